@@ -178,9 +178,10 @@ Public Class Form1
                             Continue For
                         End If
 
-                        ' The image is stretched to exactly newWidth x newHeight and no proportion
-                        ' is computed. With Keep Aspect Ratio checked, height equals width, so a
-                        ' width of 800 gives 800x800.
+                        ' The image is stretched to exactly newWidth x newHeight. With Keep Aspect
+                        ' Ratio checked, the height follows the source image, so 400x200 at a width
+                        ' of 100 gives 100x50.
+                        If CheckBox1.Checked Then newHeight = CInt(originalImage.Height * newWidth / originalImage.Width)
                         Using newImage As New Bitmap(originalImage, New Size(newWidth, newHeight))
                             Dim fileNameWithoutPath As String = Path.GetFileName(fileName)
 
@@ -213,27 +214,32 @@ Public Class Form1
                        ' The controls are re-enabled only while Form3 is still open.
                        If Form3.Visible = True Then
                            Form3.Close()
-
-                           ' Height stays disabled while CheckBox1 is checked because it follows
-                           ' the width.
-                           If CheckBox1.Checked Then
-                               txtWidth.Enabled = True
-                               txtHeight.Enabled = False
-                           Else
-                               txtWidth.Enabled = True
-                               txtHeight.Enabled = True
-                           End If
-
-                           CheckBox1.Enabled = True
-                           Button1.Enabled = True
-                           Button3.Enabled = True
-                           Button2.Enabled = True
-                           Button4.Enabled = True
+                           EnableInputs()
                        End If
                        MessageBox.Show(msg_009, msg_010, MessageBoxButtons.OK, MessageBoxIcon.Information)
                    Catch ex As Exception
                    End Try
                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Gives the inputs back at the end of a run, and when Form2 is closed without OK.
+    ''' </summary>
+    Public Sub EnableInputs()
+        ' Height stays disabled while CheckBox1 is checked because it follows the width.
+        If CheckBox1.Checked Then
+            txtWidth.Enabled = True
+            txtHeight.Enabled = False
+        Else
+            txtWidth.Enabled = True
+            txtHeight.Enabled = True
+        End If
+
+        CheckBox1.Enabled = True
+        Button1.Enabled = True
+        Button3.Enabled = True
+        Button2.Enabled = True
+        Button4.Enabled = True
     End Sub
 
     Public Sub jalankan()
