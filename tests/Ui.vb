@@ -29,10 +29,7 @@ Public Class LanguageFilesBesideTheHost
     End Sub
 End Class
 
-''' <summary>
-''' Runs test bodies on one STA thread, where My.Forms gives that thread's default instances of
-''' the program's windows, as they are on the program's UI thread.
-''' </summary>
+''' <summary>Drives the program's windows as its UI thread does.</summary>
 Module Ui
     ''' <summary>Captions of the message boxes closed while the body ran, in order.</summary>
     Public Captions As New List(Of String)()
