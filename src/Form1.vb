@@ -163,7 +163,8 @@ Public Class Form1
                    Form3.Show()
                End Sub)
 
-        For Each fileName As String In imageFiles
+        ' A copy is walked, so a delete from the list during the run does not end the loop.
+        For Each fileName As String In imageFiles.ToList()
             Try
                 If Not File.Exists(fileName) Then
                     MessageBox.Show(msg_001 & " " & Path.GetFileName(fileName) & " " & msg_002, msg_003, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -211,11 +212,12 @@ Public Class Form1
         Invoke(Sub()
                    Try
                        Form3.ProgressBar1.Value = 0
-                       ' The controls are re-enabled only while Form3 is still open.
+                       ' Form3 is closed unless the user closed it already; the controls are
+                       ' re-enabled either way.
                        If Form3.Visible = True Then
                            Form3.Close()
-                           EnableInputs()
                        End If
+                       EnableInputs()
                        MessageBox.Show(msg_009, msg_010, MessageBoxButtons.OK, MessageBoxIcon.Information)
                    Catch ex As Exception
                    End Try

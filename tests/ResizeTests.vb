@@ -23,14 +23,14 @@ Public Class ResizeTests
     <Fact>
     Public Sub ResizeRunWritesEachImageAndSkipsAMissingOne()
         Dim source = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
-        Dim wide = MakeImage(source, "wide.png", 400, 200)
-        Dim tall = MakeImage(source, "tall.png", 100, 300)
+        Dim wide = MakeImage(source, "wide.png", 4000, 2000)
+        Dim tall = MakeImage(source, "tall.png", 1000, 3000)
         Dim gone = MakeImage(source, "gone.png", 50, 50)
         File.Delete(gone)
 
         OnUiThread(Sub()
                        Dim main = StartForm1()
-                       AddImages(main, wide, gone, tall)
+                       AddImages(main, wide, tall, gone)
 
                        For Each keepRatio In {True, False}
                            Dim dest = Directory.CreateDirectory(Path.Combine(source, keepRatio.ToString())).FullName
@@ -43,6 +43,14 @@ Public Class ResizeTests
                            Assert.False(main.Button1.Enabled)
                            MyProject.Forms.Form2.TextBox1.Text = dest
                            MyProject.Forms.Form2.Button2.PerformClick()
+                           If Not keepRatio Then
+                               ' The user deletes a row and closes the progress window while the first
+                               ' image is resized; the run goes on and gives the inputs back.
+                               PumpUntil(Function() MyProject.Forms.Form3.Visible)
+                               main.ListView1.Items(0).Selected = True
+                               main.Button2.PerformClick()
+                               MyProject.Forms.Form3.Close()
+                           End If
                            PumpUntil(Function() Captions.Contains(msg_010))
 
                            Assert.Equal({msg_003, msg_010}, Captions)
