@@ -134,7 +134,8 @@ Public Class Form1
 
     Public Sub mulai()
         ' This runs on the worker thread started by jalankan. KeyPress admits typed digits only,
-        ' and the Leave handlers turn an empty box into "0".
+        ' the Leave handlers turn an empty box into "0", and Button3_Click lets through only
+        ' numbers that fit an Integer.
         Dim newWidth As Integer = Convert.ToInt32(txtWidth.Text)
         Dim newHeight As Integer = Convert.ToInt32(txtHeight.Text)
         Dim destinationFolder As String = folderdest
@@ -258,7 +259,7 @@ Public Class Form1
         ElseIf txtWidth.Text = "0" Or txtHeight.Text = "0" Then
             MsgBox(msg_011, MsgBoxStyle.Exclamation, msg_012)
             txtWidth.Focus()
-        ElseIf txtWidth.Text = "0" Or txtHeight.Text = "0" Then
+        ElseIf Not Integer.TryParse(txtWidth.Text, Nothing) Or Not Integer.TryParse(txtHeight.Text, Nothing) Then
             MsgBox(msg_011, MsgBoxStyle.Exclamation, msg_012)
             txtWidth.Focus()
         Else

@@ -73,12 +73,20 @@ Public Class ResizeTests
     End Sub
 
     <Fact>
-    Public Sub OkWithoutAFolderStartsNoRunAndClosingGivesTheInputsBack()
+    Public Sub SizeTooLargeOrOkWithoutAFolderStartsNoRunAndClosingGivesTheInputsBack()
         OnUiThread(Sub()
                        Dim main = StartForm1()
                        AddImages(main, Path.Combine(Path.GetTempPath(), "none.png"))
-                       main.txtWidth.Text = "10"
+                       ' Digits alone can make a width too large for an Integer.
+                       main.txtWidth.Text = "99999999999"
                        main.txtHeight.Text = "10"
+                       main.Button3.PerformClick()
+                       Assert.Equal({msg_012}, Captions)
+                       Assert.False(MyProject.Forms.Form2.Visible)
+                       Assert.True(main.Button3.Enabled)
+                       Captions.Clear()
+
+                       main.txtWidth.Text = "10"
                        main.Button3.PerformClick()
                        Dim dest = MyProject.Forms.Form2
                        dest.TextBox1.Text = ""
