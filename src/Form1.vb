@@ -523,6 +523,8 @@ Public Class Form1
 
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
         ' Clipboard.SetText throws when the text is empty.
-        Clipboard.SetText(TextBox2.Text)
+        If TextBox2.Text <> "" Then
+            Clipboard.SetText(TextBox2.Text)
+        End If
     End Sub
 End Class
