@@ -25,6 +25,10 @@ Public Class LanguageTests
                        Next
                        Assert.Equal(4, addLabels.Count)
                    End Sub)
+        ' A language file made elsewhere may end its lines with LF or CR alone.
+        For Each ending In {vbLf, vbCr}
+            Assert.Equal("OK", GetValueFromText("btn_ok=OK" & ending & "txt_lang=Language", "btn_ok"))
+        Next
     End Sub
 
     <Fact>
