@@ -8,18 +8,20 @@ Public Class EncryptionDecryption
     ' Encrypt the input text using Triple DES CBC with PKCS7 padding
     Public Shared Function EncryptText(input As String) As String
         Try
-            Dim tripleDes As New TripleDESCryptoServiceProvider()
-            tripleDes.Key = Key
-            tripleDes.IV = IV
-            tripleDes.Mode = CipherMode.CBC
-            tripleDes.Padding = PaddingMode.PKCS7
+            Using tripleDes As New TripleDESCryptoServiceProvider()
+                tripleDes.Key = Key
+                tripleDes.IV = IV
+                tripleDes.Mode = CipherMode.CBC
+                tripleDes.Padding = PaddingMode.PKCS7
 
-            Dim data As Byte() = System.Text.Encoding.UTF8.GetBytes(input)
-            Dim encryptor As ICryptoTransform = tripleDes.CreateEncryptor()
+                Dim data As Byte() = System.Text.Encoding.UTF8.GetBytes(input)
+                Using encryptor As ICryptoTransform = tripleDes.CreateEncryptor()
 
-            Dim encryptedData As Byte() = encryptor.TransformFinalBlock(data, 0, data.Length)
+                    Dim encryptedData As Byte() = encryptor.TransformFinalBlock(data, 0, data.Length)
 
-            Return Convert.ToBase64String(encryptedData) ' Return as base64 string
+                    Return Convert.ToBase64String(encryptedData) ' Return as base64 string
+                End Using
+            End Using
         Catch ex As Exception
             Return "Error: " & ex.Message
         End Try
@@ -27,18 +29,20 @@ Public Class EncryptionDecryption
 
     Public Shared Function DecryptText(input As String) As String
         Try
-            Dim tripleDes As New TripleDESCryptoServiceProvider()
-            tripleDes.Key = Key
-            tripleDes.IV = IV
-            tripleDes.Mode = CipherMode.CBC
-            tripleDes.Padding = PaddingMode.PKCS7
+            Using tripleDes As New TripleDESCryptoServiceProvider()
+                tripleDes.Key = Key
+                tripleDes.IV = IV
+                tripleDes.Mode = CipherMode.CBC
+                tripleDes.Padding = PaddingMode.PKCS7
 
-            Dim encryptedData As Byte() = Convert.FromBase64String(input)
-            Dim decryptor As ICryptoTransform = tripleDes.CreateDecryptor()
+                Dim encryptedData As Byte() = Convert.FromBase64String(input)
+                Using decryptor As ICryptoTransform = tripleDes.CreateDecryptor()
 
-            Dim decryptedData As Byte() = decryptor.TransformFinalBlock(encryptedData, 0, encryptedData.Length)
+                    Dim decryptedData As Byte() = decryptor.TransformFinalBlock(encryptedData, 0, encryptedData.Length)
 
-            Return System.Text.Encoding.UTF8.GetString(decryptedData)
+                    Return System.Text.Encoding.UTF8.GetString(decryptedData)
+                End Using
+            End Using
         Catch ex As Exception
             Return "Error: " & ex.Message
         End Try
