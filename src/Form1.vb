@@ -88,13 +88,13 @@ Public Class Form1
             imageFiles.AddRange(fileDialog.FileNames)
 
             For Each fileName As String In fileDialog.FileNames
-                Dim fileNameWithoutJpg As String = Path.GetFileName(fileName)
+                Dim fileNameWithoutPath As String = Path.GetFileName(fileName)
                 Dim fileType As String = Path.GetExtension(fileName).TrimStart("."c).ToUpper()
                 Dim fileSize As Long = New FileInfo(fileName).Length
 
                 Dim formattedSize As String = FormatFileSize(fileSize)
 
-                Dim newItem As New ListViewItem(fileNameWithoutJpg)
+                Dim newItem As New ListViewItem(fileNameWithoutPath)
                 newItem.SubItems.Add(fileType)
                 newItem.SubItems.Add(formattedSize)
                 ' Tag keeps the full path. The row text is only the file name, and delete needs
