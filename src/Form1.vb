@@ -105,7 +105,7 @@ Public Class Form1
             Next
 
             itemcount = ListView1.Items.Count.ToString()
-            Label4.Text = CDbl(itemcount)
+            Label4.Text = itemcount
 
             Button3.Enabled = True
             Button4.Enabled = True
@@ -377,7 +377,7 @@ Public Class Form1
             ListView1.Items.Remove(selectedItem)
 
             itemcount = ListView1.Items.Count.ToString()
-            Label4.Text = CDbl(itemcount)
+            Label4.Text = itemcount
 
             ' With no rows left, the start, delete and clear actions are turned off.
             If ListView1.Items.Count = 0 Then
@@ -398,7 +398,7 @@ Public Class Form1
         imageFiles.Clear()
         ListView1.Items.Clear()
         itemcount = ListView1.Items.Count.ToString()
-        Label4.Text = CDbl(itemcount)
+        Label4.Text = itemcount
         Button3.Enabled = False
         Button4.Enabled = False
         Button2.Enabled = False
