@@ -485,8 +485,8 @@ Public Class Form1
         End If
 
         ' Gambar teks dengan warna yang sesuai
-        Dim itemTextColor As Brush = SystemBrushes.ControlText
-        e.Graphics.DrawString(comboItem.Text, e.Font, itemTextColor, e.Bounds.Left + 20, e.Bounds.Top + 2)
+        Dim itemTextBrush As Brush = SystemBrushes.ControlText
+        e.Graphics.DrawString(comboItem.Text, e.Font, itemTextBrush, e.Bounds.Left + 20, e.Bounds.Top + 2)
 
         ' Gambar fokus jika diperlukan
         e.DrawFocusRectangle()
