@@ -256,10 +256,8 @@ Public Class Form1
 
         If IsListViewEmpty() Or IsImageFilesEmpty() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
-        ElseIf txtWidth.Text = "0" Or txtHeight.Text = "0" Then
-            MsgBox(msg_011, MsgBoxStyle.Exclamation, msg_012)
-            txtWidth.Focus()
-        ElseIf Not Integer.TryParse(txtWidth.Text, Nothing) Or Not Integer.TryParse(txtHeight.Text, Nothing) Then
+        ElseIf txtWidth.Text = "0" Or txtHeight.Text = "0" Or
+               Not Integer.TryParse(txtWidth.Text, Nothing) Or Not Integer.TryParse(txtHeight.Text, Nothing) Then
             MsgBox(msg_011, MsgBoxStyle.Exclamation, msg_012)
             txtWidth.Focus()
         Else
